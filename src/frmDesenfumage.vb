@@ -93,19 +93,19 @@ Public Class frmDesenfumage
         Dim msg As String
 
         ' Vérifier que les données sont bien saisies --> Champ hauteur de référence
-        If TextHr.Text = "" Then
+        If Not IsNumeric(TextHr.Text) Then
             msg = "Vous avez oublié d'indiquer la hauteur de référence"
             MsgBox(msg, MsgBoxStyle.Exclamation, Me.Text)
             verif = False
             Exit Sub
         Else
-            ' Only an empty field is rejected here. CDbl reads the text with the current culture
-            ' and throws on text it cannot parse.
+            ' An empty field, or text that does not read as a number in the current culture (a lone
+            ' separator, two separators), is rejected above, so CDbl does not throw.
             Hr = CDbl(TextHr.Text)
         End If
 
         ' Vérifier que les données sont bien saisies --> Champ hauteur libre
-        If TextHl.Text = "" Then
+        If Not IsNumeric(TextHl.Text) Then
             msg = "Vous avez oublié d'indiquer la hauteur libre"
             MsgBox(msg, MsgBoxStyle.Exclamation, Me.Text)
             verif = False
@@ -115,7 +115,7 @@ Public Class frmDesenfumage
         End If
 
         ' Vérifier que les données sont bien saisies --> Surface
-        If TextS.Text = "" Then
+        If Not IsNumeric(TextS.Text) Then
             msg = "Vous avez oublié d'indiquer la surface du canton"
             MsgBox(msg, MsgBoxStyle.Exclamation, Me.Text)
             verif = False
@@ -150,7 +150,7 @@ Public Class frmDesenfumage
             K = 0.3
         End If
         If RbtnExu08.Checked = True Then
-            If TextK.Text = "" Then
+            If Not IsNumeric(TextK.Text) Then
                 msg = "Vous avez oublié d'indiquer le coefficient d'efficacité de l'exutoire"
                 MsgBox(msg, MsgBoxStyle.Exclamation, Me.Text)
                 verif = False

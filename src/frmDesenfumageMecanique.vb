@@ -30,8 +30,8 @@ Public Class frmDesenfumageMecanique
     End Sub
     Private Sub BtnCalcul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalcul.Click
         Dim verif As Boolean = True
-        ' Lecture stops at the first empty field, and later fields keep their previous values, so
-        ' verif must block the calculation.
+        ' Lecture stops at the first empty or non-numeric field, and later fields keep their previous
+        ' values, so verif must block the calculation.
         Lecture(verif)
         If verif = False Then
             Text1.Text = ""
@@ -48,20 +48,20 @@ Public Class frmDesenfumageMecanique
     Private Sub Lecture(ByRef verif As Boolean)
         Dim msg As String
 
-        If TextH.Text = "" Then
+        If Not IsNumeric(TextH.Text) Then
             msg = "Vous avez oublié d'indiquer la hauteur du canton"
             MsgBox(msg, MsgBoxStyle.Exclamation, Me.Text)
             verif = False
         Else
             ' The text must parse as a number in the current culture, or CDbl throws.
             H = CDbl(TextH.Text)
-            If Textlarg.Text = "" Then
+            If Not IsNumeric(Textlarg.Text) Then
                 msg = "Vous avez oublié d'indiquer la largeur du canton"
                 MsgBox(msg, MsgBoxStyle.Exclamation, Me.Text)
                 verif = False
             Else
                 Larg = CDbl(Textlarg.Text)
-                If TextLong.Text = "" Then
+                If Not IsNumeric(TextLong.Text) Then
                     msg = "Vous avez oublié d'indiquer la longueur du canton"
                     MsgBox(msg, MsgBoxStyle.Exclamation, Me.Text)
                     verif = False

@@ -66,9 +66,10 @@ Public Class EssaiDesenfumage
         End Using
     End Sub
 
-    ' Champ vide, hauteur libre sous Hr / 2, sous 1,80 m, fumées sous 0,25 Hr, sous 2 m au-delà de 8 m
+    ' Champ vide ou réduit au séparateur, hauteur libre sous Hr / 2, sous 1,80 m, fumées sous 0,25 Hr, sous 2 m au-delà de 8 m
     <Theory>
     <InlineData("", "4.5", "800")>
+    <InlineData(".", "4.5", "800")>
     <InlineData("6", "4.5", "")>
     <InlineData("6", "2.9", "800")>
     <InlineData("3", "1.7", "800")>

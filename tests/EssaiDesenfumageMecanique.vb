@@ -33,9 +33,10 @@ Public Class EssaiDesenfumageMecanique
         End Using
     End Sub
 
-    ' Champ vide, longueur ou largeur au-delà de 60 m
+    ' Champ vide ou à deux séparateurs, longueur ou largeur au-delà de 60 m
     <Theory>
     <InlineData("", "10", "20")>
+    <InlineData("3", "1.2.3", "20")>
     <InlineData("3", "10", "")>
     <InlineData("3", "10", "61")>
     <InlineData("3", "61", "20")>
