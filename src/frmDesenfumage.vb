@@ -56,7 +56,7 @@ Public Class frmDesenfumage
         TextK.SelectionLength = TextK.Text.Length
     End Sub
 
-    Private Sub Texthk_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextK.KeyPress
+    Private Sub Textk_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextK.KeyPress
         General.Gestion_Keypress(e, TextK)
     End Sub
 

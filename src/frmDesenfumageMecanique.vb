@@ -14,7 +14,7 @@ Public Class frmDesenfumageMecanique
         Gestion_Keypress(e, TextH)
     End Sub
 
-    Private Sub Texthl_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Textlarg.Enter
+    Private Sub Textlarg_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Textlarg.Enter
         Textlarg.SelectionStart = 0
         Textlarg.SelectionLength = Textlarg.Text.Length
     End Sub
@@ -25,7 +25,7 @@ Public Class frmDesenfumageMecanique
         TextLong.SelectionStart = 0
         TextLong.SelectionLength = TextLong.Text.Length
     End Sub
-    Private Sub Texts_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextLong.KeyPress
+    Private Sub Textlong_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextLong.KeyPress
         Gestion_Keypress(e, TextLong)
     End Sub
     Private Sub BtnCalcul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalcul.Click
